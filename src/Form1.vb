@@ -1,0 +1,242 @@
+Imports System.IO
+Public Class Form1
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
+        Dim String1, str1 As String, lngMstrLn As Long, new_line As String
+
+        Dim lngX As Integer
+        Dim MstrData As String
+        Dim f2 As Integer
+        Dim intFile2 As Integer
+        Dim before, after As Integer
+        Dim P9 As String
+        Dim p8 As String
+        Dim found1 As Boolean
+        Dim j_count, k_count As Long
+
+        ' Exactly one source must be set; with none or both, nothing is written.
+        If indata = "" And pastedtxt = "" Then
+            Exit Sub
+        End If
+
+        If indata <> "" And pastedtxt <> "" Then
+            Exit Sub
+        End If
+
+        Label6.Text = "Please wait...."
+        Label6.Refresh()
+
+        If pastedtxt = "" Then
+            intFile2 = FreeFile()
+            FileOpen(intFile2, indata, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
+            MstrData = ""
+
+            Do While Not EOF(intFile2)
+                str1 = LineInput(intFile2)
+                ' Lines are trimmed and joined with no separator, so the last word of one line
+                ' runs into the first word of the next. Line-break delimiters therefore only occur
+                ' in pasted text.
+                MstrData = MstrData & Trim(str1)
+            Loop
+            FileClose({intFile2})
+        End If
+        If indata = "" Then
+            MstrData = pastedtxt
+        End If
+
+        MstrData = Replace(MstrData, Chr(9), " ")
+        f2 = FreeFile()
+
+        ' Output mode empties the previous results before writing.
+        FileOpen(f2, app_data_path, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
+
+        String1 = Trim(txtparser.Text)
+        lngMstrLn = Len(String1)
+
+        If optbeforeafter.Checked = True Then
+            before = txtbefore.Text
+            after = txtafter.Text
+            ' LSet pads "*" with spaces to the given width, or gives an empty string for 0, so Mid
+            ' below never starts before position 1. E.g. before 2, after 3 and a 2-character term
+            ' give 7 characters per hit.
+            P9 = LSet("*", before)
+            p8 = LSet("*", after)
+
+            MstrData = P9 & MstrData & p8
+            lngX = InStr(MstrData, String1)
+
+            Do While lngX > 0
+                new_line = Mid(MstrData, lngX - before, before + lngMstrLn + after)
+                PrintLine(f2, new_line)
+                ' Searching again from lngX + 1 also reports overlapping hits, e.g. "aa" twice in
+                ' "aaa". An empty term matches at every position.
+                lngX = InStr(lngX + 1, MstrData, String1)
+            Loop
+
+        End If
+
+
+        If optword.Checked = True Then
+            found1 = False
+            j_count = 0
+            k_count = 0
+
+            'when String1 is found, search one character at a time to the left and to the right for a delimiter
+            P9 = LSet("*", 40)
+            p8 = LSet("*", 60)
+
+
+            ' The 40- and 60-character pads match the scan limits below, so Mid never reads before
+            ' the start or past the end. Their spaces also count as delimiters.
+            MstrData = P9 & MstrData & p8
+
+                lngX = InStr(MstrData, String1)
+
+                Do While lngX > 0
+
+                    Do While found1 = False And j_count < 40
+                        j_count = j_count + 1
+
+                        Select Case Asc(Mid(MstrData, lngX - j_count, 1))
+                            Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
+                                'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
+                                found1 = True
+                        End Select
+                    Loop
+
+                    found1 = False
+
+                    Do While found1 = False And k_count < 60
+                        k_count = k_count + 1
+
+                        ' The right scan starts at the term's second character, so a delimiter
+                        ' inside the term ends the word there.
+                        Select Case Asc(Mid(MstrData, lngX + k_count, 1))
+
+                            Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
+                                'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
+
+                                found1 = True
+                        End Select
+                    Loop
+                    found1 = False
+                    new_line = Mid(MstrData, lngX - j_count + 1, j_count + k_count - 1)
+                    PrintLine(f2, new_line)
+                    lngX = InStr(lngX + 1, MstrData, String1)
+                    ' Counters restart for each hit.
+                    j_count = 0
+                    k_count = 0
+                Loop
+
+        End If
+
+        FileClose({f2})
+
+        Label6.Text = "Finished - \Outdata872.dat "
+        Label6.Refresh()
+    End Sub
+
+
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        optword.Checked = True
+        indata = ""
+        frmpastein.TextBox1.Text = ""
+        pastedtxt = ""
+
+        If Not My.Computer.FileSystem.DirectoryExists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\Telvonor") Then
+            MkDir(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\Telvonor")
+        End If
+        app_data_path = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\Telvonor\Outdata872.dat"
+
+        Dim file_outdata As Integer = FreeFile()
+        ' Append mode creates the file without erasing it, so DATA OUT can open it before any run.
+        FileOpen(file_outdata, app_data_path, OpenMode.Append, OpenAccess.Write, OpenShare.Shared)
+        FileClose({file_outdata})
+    End Sub
+
+    Private Sub optbeforeafter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optbeforeafter.CheckedChanged
+        If optbeforeafter.Checked = True Then
+            Frame2.Enabled = True
+            Label4.Enabled = True
+            Label5.Enabled = True
+            txtbefore.Enabled = True
+            txtafter.Enabled = True
+        Else
+            Frame2.Enabled = False
+            Label4.Enabled = False
+            Label5.Enabled = False
+            txtbefore.Enabled = False
+            txtafter.Enabled = False
+
+        End If
+    End Sub
+
+    Private Sub ReadmeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadmeToolStripMenuItem.Click
+        Dim new_data As String
+        readmescr.Visible = True
+        Dim alldata As String
+        Dim intFile2 As Integer
+
+        intFile2 = FreeFile()
+        FileOpen(intFile2, System.Environment.CurrentDirectory & "\Readme.txt", OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
+
+        alldata = ""
+
+        Do While Not EOF(intFile2)
+            new_data = LineInput(intFile2)
+            alldata = alldata & new_data & vbCrLf
+        Loop
+        readmescr.TextBox1.Text = alldata
+
+        readmescr.Show()
+        FileClose({intFile2})
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ofdialog.ShowDialog()
+    End Sub
+
+    Private Sub ofdialog_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ofdialog.FileOk
+
+        ' This check is case-sensitive and does not require a dot.
+        If ofdialog.FileName.EndsWith("txt") Then
+            indata = ofdialog.FileName
+        End If
+        If Not ofdialog.FileName.EndsWith("txt") Then
+            MsgBox("YOU DID NOT SELECT A TEXT(txt) FILE!", , "WRONG FILE TYPE")
+        End If
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim new_data, alldata As String
+
+        Dim intFile2 As Integer
+        readmescr2.Visible = True
+
+
+        intFile2 = FreeFile()
+        FileOpen(intFile2, app_data_path, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
+
+        alldata = ""
+
+        Do While Not EOF(intFile2)
+            new_data = LineInput(intFile2)
+            alldata = alldata & new_data & vbCrLf
+        Loop
+        readmescr2.TextBox1.Text = alldata
+
+        readmescr2.Show()
+        FileClose({intFile2})
+    End Sub
+
+
+
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        frmpastein.Show()
+    End Sub
+End Class
