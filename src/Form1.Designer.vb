@@ -209,7 +209,7 @@ Partial Class Form1
         '
         'ofdialog
         '
-        Me.ofdialog.Filter = "Text files (*.txt)|"
+        Me.ofdialog.Filter = "Text files (*.txt)|*.txt"
         '
         'Button2
         '

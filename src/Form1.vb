@@ -82,7 +82,7 @@ Public Class Form1
 
             'when String1 is found, search one character at a time to the left and to the right for a delimiter
             P9 = LSet("*", 40)
-            p8 = LSet("*", 60)
+            p8 = RSet("*", 60)
 
 
             ' The 40- and 60-character pads match the scan limits below, so Mid never reads before
