@@ -68,12 +68,15 @@ Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub BeforeAfter_WritesTheGivenCharactersAroundEachHit()
+    Public Sub BeforeAfter_WritesTheGivenCharactersAroundEachHitOverlappingOnesToo()
         Using f As Form1 = Start()
             f.optbeforeafter.Checked = True
             f.txtbefore.Text = "2"
             f.txtafter.Text = "1"
             Assert.Equal({"bcXYd", "efXYg"}, Run(f, "abcXYdefXYg", "XY"))
+            f.txtbefore.Text = "0"
+            f.txtafter.Text = "0"
+            Assert.Equal({"aa", "aa"}, Run(f, "aaa", "aa"))
         End Using
     End Sub
 
@@ -114,16 +117,6 @@ Public Class JobsTests
             Assert.Equal({"old"}, Run(f, "", "@"))
             Module1.indata = Module1.app_data_path
             Assert.Equal({"old"}, Run(f, "a@b", "@"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub DoItNow_ReportsOverlappingHitsEach()
-        Using f As Form1 = Start()
-            f.optbeforeafter.Checked = True
-            f.txtbefore.Text = "0"
-            f.txtafter.Text = "0"
-            Assert.Equal({"aa", "aa"}, Run(f, "aaa", "aa"))
         End Using
     End Sub
 End Class
