@@ -13,12 +13,16 @@ Public Class Form1
         Dim found1 As Boolean
         Dim j_count, k_count As Long
 
-        ' Exactly one source must be set; with none or both, nothing is written.
+        ' Exactly one source and a search term must be set; otherwise nothing is written.
         If indata = "" And pastedtxt = "" Then
             Exit Sub
         End If
 
         If indata <> "" And pastedtxt <> "" Then
+            Exit Sub
+        End If
+
+        If Trim(txtparser.Text) = "" Then
             Exit Sub
         End If
 
@@ -32,10 +36,9 @@ Public Class Form1
 
             Do While Not EOF(intFile2)
                 str1 = LineInput(intFile2)
-                ' Lines are trimmed and joined with no separator, so the last word of one line
-                ' runs into the first word of the next. Line-break delimiters therefore only occur
-                ' in pasted text.
-                MstrData = MstrData & Trim(str1)
+                ' Lines are trimmed and joined with a space, so the words of one line stay apart
+                ' from those of the next. Line-break delimiters therefore only occur in pasted text.
+                MstrData = MstrData & Trim(str1) & " "
             Loop
             FileClose({intFile2})
         End If
@@ -48,88 +51,92 @@ Public Class Form1
 
         ' Output mode empties the previous results before writing.
         FileOpen(f2, app_data_path, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
+        Try
 
-        String1 = Trim(txtparser.Text)
-        lngMstrLn = Len(String1)
+            String1 = Trim(txtparser.Text)
+            lngMstrLn = Len(String1)
 
-        If optbeforeafter.Checked = True Then
-            before = txtbefore.Text
-            after = txtafter.Text
-            ' LSet pads "*" with spaces to the given width, or gives an empty string for 0, so Mid
-            ' below never starts before position 1. E.g. before 2, after 3 and a 2-character term
-            ' give 7 characters per hit.
-            P9 = LSet("*", before)
-            p8 = LSet("*", after)
+            If optbeforeafter.Checked = True Then
+                ' Val reads an empty or non-numeric box as 0.
+                before = Val(txtbefore.Text)
+                after = Val(txtafter.Text)
+                ' LSet pads "*" with spaces to the given width, or gives an empty string for 0, so Mid
+                ' below never starts before position 1. E.g. before 2, after 3 and a 2-character term
+                ' give 7 characters per hit.
+                P9 = LSet("*", before)
+                p8 = LSet("*", after)
 
-            MstrData = P9 & MstrData & p8
-            lngX = InStr(MstrData, String1)
-
-            Do While lngX > 0
-                new_line = Mid(MstrData, lngX - before, before + lngMstrLn + after)
-                PrintLine(f2, new_line)
-                ' Searching again from lngX + 1 also reports overlapping hits, e.g. "aa" twice in
-                ' "aaa". An empty term matches at every position.
-                lngX = InStr(lngX + 1, MstrData, String1)
-            Loop
-
-        End If
-
-
-        If optword.Checked = True Then
-            found1 = False
-            j_count = 0
-            k_count = 0
-
-            'when String1 is found, search one character at a time to the left and to the right for a delimiter
-            P9 = LSet("*", 40)
-            p8 = RSet("*", 60)
-
-
-            ' The 40- and 60-character pads match the scan limits below, so Mid never reads before
-            ' the start or past the end. Their spaces also count as delimiters.
-            MstrData = P9 & MstrData & p8
-
+                MstrData = P9 & MstrData & p8
                 lngX = InStr(MstrData, String1)
 
                 Do While lngX > 0
-
-                    Do While found1 = False And j_count < 40
-                        j_count = j_count + 1
-
-                        Select Case Asc(Mid(MstrData, lngX - j_count, 1))
-                            Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
-                                'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
-                                found1 = True
-                        End Select
-                    Loop
-
-                    found1 = False
-
-                    Do While found1 = False And k_count < 60
-                        k_count = k_count + 1
-
-                        ' The right scan starts at the term's second character, so a delimiter
-                        ' inside the term ends the word there.
-                        Select Case Asc(Mid(MstrData, lngX + k_count, 1))
-
-                            Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
-                                'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
-
-                                found1 = True
-                        End Select
-                    Loop
-                    found1 = False
-                    new_line = Mid(MstrData, lngX - j_count + 1, j_count + k_count - 1)
+                    new_line = Mid(MstrData, lngX - before, before + lngMstrLn + after)
                     PrintLine(f2, new_line)
+                    ' Searching again from lngX + 1 also reports overlapping hits, e.g. "aa" twice in
+                    ' "aaa".
                     lngX = InStr(lngX + 1, MstrData, String1)
-                    ' Counters restart for each hit.
-                    j_count = 0
-                    k_count = 0
                 Loop
 
-        End If
+            End If
 
-        FileClose({f2})
+
+            If optword.Checked = True Then
+                found1 = False
+                j_count = 0
+                k_count = 0
+
+                'when String1 is found, search one character at a time to the left and to the right for a delimiter
+                P9 = LSet("*", 40)
+                p8 = RSet("*", 60)
+
+
+                ' The 40- and 60-character pads match the scan limits below, so Mid never reads before
+                ' the start or past the end. Their spaces also count as delimiters.
+                MstrData = P9 & MstrData & p8
+
+                    lngX = InStr(MstrData, String1)
+
+                    Do While lngX > 0
+
+                        Do While found1 = False And j_count < 40
+                            j_count = j_count + 1
+
+                            Select Case Asc(Mid(MstrData, lngX - j_count, 1))
+                                Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
+                                    'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
+                                    found1 = True
+                            End Select
+                        Loop
+
+                        found1 = False
+
+                        Do While found1 = False And k_count < 60
+                            k_count = k_count + 1
+
+                            ' The right scan starts at the term's second character, so a delimiter
+                            ' inside the term ends the word there.
+                            Select Case Asc(Mid(MstrData, lngX + k_count, 1))
+
+                                Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
+                                    'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
+
+                                    found1 = True
+                            End Select
+                        Loop
+                        found1 = False
+                        new_line = Mid(MstrData, lngX - j_count + 1, j_count + k_count - 1)
+                        PrintLine(f2, new_line)
+                        lngX = InStr(lngX + 1, MstrData, String1)
+                        ' Counters restart for each hit.
+                        j_count = 0
+                        k_count = 0
+                    Loop
+
+            End If
+
+        Finally
+            FileClose({f2})
+        End Try
 
         Label6.Text = "Finished - \Outdata872.dat "
         Label6.Refresh()

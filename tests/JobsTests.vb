@@ -36,13 +36,13 @@ Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub ChooseDataIn_ReadsTheTxtFileWithItsLinesTrimmedAndJoined()
+    Public Sub ChooseDataIn_ReadsTheTxtFileWithItsLinesTrimmedAndKeptApart()
         Dim path As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "extracto-in.txt")
-        File.WriteAllText(path, "  mail ann@x.org  " & vbLf & "now" & vbLf)
+        File.WriteAllText(path, "  mail ann@x.org  " & vbLf & "bob@y.com" & vbLf)
         Using f As Form1 = Start()
             f.ofdialog.FileName = path
             GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.ofdialog, {New CancelEventArgs})
-            Assert.Equal({"ann@x.orgnow"}, Run(f, Module1.pastedtxt, "@"))
+            Assert.Equal({"ann@x.org", "bob@y.com"}, Run(f, Module1.pastedtxt, "@"))
         End Using
         File.Delete(path)
     End Sub
@@ -77,6 +77,9 @@ Public Class JobsTests
             f.txtbefore.Text = "0"
             f.txtafter.Text = "0"
             Assert.Equal({"aa", "aa"}, Run(f, "aaa", "aa"))
+            f.txtbefore.Text = ""
+            f.txtafter.Text = ""
+            Assert.Equal({"XY"}, Run(f, "aXYb", "XY"))
         End Using
     End Sub
 
@@ -111,10 +114,11 @@ Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub DoItNow_WithNoSourceOrWithBothWritesNothing()
+    Public Sub DoItNow_WithNoSourceOrBothOrNoTermWritesNothing()
         Using f As Form1 = Start()
             File.WriteAllText(Module1.app_data_path, "old")
             Assert.Equal({"old"}, Run(f, "", "@"))
+            Assert.Equal({"old"}, Run(f, "a@b", ""))
             Module1.indata = Module1.app_data_path
             Assert.Equal({"old"}, Run(f, "a@b", "@"))
         End Using
