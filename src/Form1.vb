@@ -8,10 +8,10 @@ Public Class Form1
         Dim f2 As Integer
         Dim intFile2 As Integer
         Dim before, after As Integer
-        Dim P9 As String
-        Dim p8 As String
+        Dim left_pad As String
+        Dim right_pad As String
         Dim found1 As Boolean
-        Dim j_count, k_count As Long
+        Dim left_count, right_count As Long
 
         ' Exactly one source and a search term must be set; otherwise nothing is written.
         If indata = "" And pastedtxt = "" Then
@@ -63,10 +63,10 @@ Public Class Form1
                 ' LSet pads "*" with spaces to the given width, or gives an empty string for 0, so Mid
                 ' below never starts before position 1. E.g. before 2, after 3 and a 2-character term
                 ' give 7 characters per hit.
-                P9 = LSet("*", before)
-                p8 = LSet("*", after)
+                left_pad = LSet("*", before)
+                right_pad = LSet("*", after)
 
-                MstrData = P9 & MstrData & p8
+                MstrData = left_pad & MstrData & right_pad
                 lngX = InStr(MstrData, String1)
 
                 Do While lngX > 0
@@ -82,26 +82,26 @@ Public Class Form1
 
             If optword.Checked = True Then
                 found1 = False
-                j_count = 0
-                k_count = 0
+                left_count = 0
+                right_count = 0
 
                 'when String1 is found, search one character at a time to the left and to the right for a delimiter
-                P9 = LSet("*", 40)
-                p8 = RSet("*", 60)
+                left_pad = LSet("*", 40)
+                right_pad = RSet("*", 60)
 
 
                 ' The 40- and 60-character pads match the scan limits below, so Mid never reads before
                 ' the start or past the end. Their spaces also count as delimiters.
-                MstrData = P9 & MstrData & p8
+                MstrData = left_pad & MstrData & right_pad
 
                     lngX = InStr(MstrData, String1)
 
                     Do While lngX > 0
 
-                        Do While found1 = False And j_count < 40
-                            j_count = j_count + 1
+                        Do While found1 = False And left_count < 40
+                            left_count = left_count + 1
 
-                            Select Case Asc(Mid(MstrData, lngX - j_count, 1))
+                            Select Case Asc(Mid(MstrData, lngX - left_count, 1))
                                 Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
                                     'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
                                     found1 = True
@@ -110,12 +110,12 @@ Public Class Form1
 
                         found1 = False
 
-                        Do While found1 = False And k_count < 60
-                            k_count = k_count + 1
+                        Do While found1 = False And right_count < 60
+                            right_count = right_count + 1
 
                             ' The right scan starts at the term's second character, so a delimiter
                             ' inside the term ends the word there.
-                            Select Case Asc(Mid(MstrData, lngX + k_count, 1))
+                            Select Case Asc(Mid(MstrData, lngX + right_count, 1))
 
                                 Case 8, 9, 10, 13, 32, 33, 34, 35, 40, 41, 44, 58, 59, 60, 62, 91, 93, 123, 125
                                     'bs tab lf carriage space ! " # ( ) , : ; < > [ ] { }
@@ -124,12 +124,12 @@ Public Class Form1
                             End Select
                         Loop
                         found1 = False
-                        new_line = Mid(MstrData, lngX - j_count + 1, j_count + k_count - 1)
+                        new_line = Mid(MstrData, lngX - left_count + 1, left_count + right_count - 1)
                         PrintLine(f2, new_line)
                         lngX = InStr(lngX + 1, MstrData, String1)
                         ' Counters restart for each hit.
-                        j_count = 0
-                        k_count = 0
+                        left_count = 0
+                        right_count = 0
                     Loop
 
             End If
