@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class Form1
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
-        Dim String1, str1 As String, lngMstrLn As Long, new_line As String
+        Dim strParser, str1 As String, lngParserLn As Long, new_line As String
 
         Dim lngX As Integer
         Dim MstrData As String
@@ -53,8 +53,8 @@ Public Class Form1
         FileOpen(f2, app_data_path, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
         Try
 
-            String1 = Trim(txtparser.Text)
-            lngMstrLn = Len(String1)
+            strParser = Trim(txtparser.Text)
+            lngParserLn = Len(strParser)
 
             If optbeforeafter.Checked = True Then
                 ' Val reads an empty or non-numeric box as 0.
@@ -67,14 +67,14 @@ Public Class Form1
                 right_pad = LSet("*", after)
 
                 MstrData = left_pad & MstrData & right_pad
-                lngX = InStr(MstrData, String1)
+                lngX = InStr(MstrData, strParser)
 
                 Do While lngX > 0
-                    new_line = Mid(MstrData, lngX - before, before + lngMstrLn + after)
+                    new_line = Mid(MstrData, lngX - before, before + lngParserLn + after)
                     PrintLine(f2, new_line)
                     ' Searching again from lngX + 1 also reports overlapping hits, e.g. "aa" twice in
                     ' "aaa".
-                    lngX = InStr(lngX + 1, MstrData, String1)
+                    lngX = InStr(lngX + 1, MstrData, strParser)
                 Loop
 
             End If
@@ -85,7 +85,7 @@ Public Class Form1
                 left_count = 0
                 right_count = 0
 
-                'when String1 is found, search one character at a time to the left and to the right for a delimiter
+                'when strParser is found, search one character at a time to the left and to the right for a delimiter
                 left_pad = LSet("*", 40)
                 right_pad = RSet("*", 60)
 
@@ -94,7 +94,7 @@ Public Class Form1
                 ' the start or past the end. Their spaces also count as delimiters.
                 MstrData = left_pad & MstrData & right_pad
 
-                    lngX = InStr(MstrData, String1)
+                    lngX = InStr(MstrData, strParser)
 
                     Do While lngX > 0
 
@@ -126,7 +126,7 @@ Public Class Form1
                         found1 = False
                         new_line = Mid(MstrData, lngX - left_count + 1, left_count + right_count - 1)
                         PrintLine(f2, new_line)
-                        lngX = InStr(lngX + 1, MstrData, String1)
+                        lngX = InStr(lngX + 1, MstrData, strParser)
                         ' Counters restart for each hit.
                         left_count = 0
                         right_count = 0
