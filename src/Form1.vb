@@ -5,7 +5,7 @@ Public Class Form1
 
         Dim lngX As Integer
         Dim MstrData As String
-        Dim f2 As Integer
+        Dim file_outdata As Integer
         Dim intFile2 As Integer
         Dim before, after As Integer
         Dim left_pad As String
@@ -47,10 +47,10 @@ Public Class Form1
         End If
 
         MstrData = Replace(MstrData, Chr(9), " ")
-        f2 = FreeFile()
+        file_outdata = FreeFile()
 
         ' Output mode empties the previous results before writing.
-        FileOpen(f2, app_data_path, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
+        FileOpen(file_outdata, app_data_path, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
         Try
 
             strParser = Trim(txtparser.Text)
@@ -71,7 +71,7 @@ Public Class Form1
 
                 Do While lngX > 0
                     new_line = Mid(MstrData, lngX - before, before + lngParserLn + after)
-                    PrintLine(f2, new_line)
+                    PrintLine(file_outdata, new_line)
                     ' Searching again from lngX + 1 also reports overlapping hits, e.g. "aa" twice in
                     ' "aaa".
                     lngX = InStr(lngX + 1, MstrData, strParser)
@@ -125,7 +125,7 @@ Public Class Form1
                         Loop
                         found1 = False
                         new_line = Mid(MstrData, lngX - left_count + 1, left_count + right_count - 1)
-                        PrintLine(f2, new_line)
+                        PrintLine(file_outdata, new_line)
                         lngX = InStr(lngX + 1, MstrData, strParser)
                         ' Counters restart for each hit.
                         left_count = 0
@@ -135,7 +135,7 @@ Public Class Form1
             End If
 
         Finally
-            FileClose({f2})
+            FileClose({file_outdata})
         End Try
 
         Label6.Text = "Finished - \Outdata872.dat "
