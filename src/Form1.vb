@@ -46,7 +46,7 @@ Public Class Form1
             MstrData = pastedtxt
         End If
 
-        MstrData = Replace(MstrData, Chr(9), " ")
+        MstrData = Replace(MstrData, vbTab, " ")
         file_outdata = FreeFile()
 
         ' Output mode empties the previous results before writing.
